@@ -233,7 +233,7 @@ Public Class OPL3
             Case 17
         End Select
 
-        If m_iChipType = OPL_TYPE.OPL3_2OP Then outp(&H104&, m_iChMask)
+        If m_iOpType = OPL_TYPE.OPL3_2OP Then outp(&H104&, m_iChMask)
 
         Dim lOffset As Long = 0
 
@@ -348,22 +348,24 @@ Public Class OPL3
         Dim byData As Byte
         Dim byNOP As Byte
         Dim lOffset As Long = ChannelToOffset(iChannel)
+        ' Operator registers sit at the channel's slot offset, as in SetTone2OP and SetTone4OP.
+        Dim lOpOffset As Long = If(m_iOpType = OPL_TYPE.OPL3_4OP, lOffset, co(iChannel))
 
         byNOP = m_byUsePSR(iChannel)
-        If ((byNOP And &H1) And (GetReg(&H20 + lOffset) And &H20)) Then
+        If ((byNOP And &H1) AndAlso (GetReg(&H20 + lOpOffset) And &H20)) Then
             ' Keeps SL in the high nibble and replaces RR with the stored pSR. This happens before
             ' key-on is cleared below, so the release uses it.
-            outp(&H80 + lOffset, (GetReg(&H80 + lOffset) And &HF0) + m_bySR(iChannel, 0))
+            outp(&H80 + lOpOffset, (GetReg(&H80 + lOpOffset) And &HF0) + m_bySR(iChannel, 0))
         End If
-        If ((byNOP And &H2) And (GetReg(&H23 + lOffset) And &H20)) Then
-            outp(&H83 + lOffset, (GetReg(&H83 + lOffset) And &HF0) + m_bySR(iChannel, 0))
+        If ((byNOP And &H2) AndAlso (GetReg(&H23 + lOpOffset) And &H20)) Then
+            outp(&H83 + lOpOffset, (GetReg(&H83 + lOpOffset) And &HF0) + m_bySR(iChannel, 1))
         End If
         If m_iOpType = OPL_TYPE.OPL3_4OP Then
-            If ((byNOP And &H4) And (GetReg(&H28 + lOffset) And &H20)) Then
-                outp(&H88 + lOffset, (GetReg(&H88 + lOffset) And &HF0) + m_bySR(iChannel, 0))
+            If ((byNOP And &H4) AndAlso (GetReg(&H28 + lOffset) And &H20)) Then
+                outp(&H88 + lOffset, (GetReg(&H88 + lOffset) And &HF0) + m_bySR(iChannel, 2))
             End If
-            If ((byNOP And &H8) And (GetReg(&H2B + lOffset) And &H20)) Then
-                outp(&H8B + lOffset, (GetReg(&H8B + lOffset) And &HF0) + m_bySR(iChannel, 0))
+            If ((byNOP And &H8) AndAlso (GetReg(&H2B + lOffset) And &H20)) Then
+                outp(&H8B + lOffset, (GetReg(&H8B + lOffset) And &HF0) + m_bySR(iChannel, 3))
             End If
         End If
 

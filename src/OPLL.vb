@@ -104,7 +104,7 @@ Public Class OPLL
 
         '---    まず音色/音量の設定 ---
         byCtl = dt(0)  '音色セット
-        outp(&H30& + iChannel, (byCtl << 4) + dt(29))            'INST & TL
+        outp(&H30& + iChannel, (byCtl << 4) + dt(27))            'INST & VOL
         ' Operator data is written only for the user tone. Writing it changes every channel
         ' currently set to instrument 0.
         If dt(0) = 0 Then
@@ -141,11 +141,11 @@ Public Class OPLL
 
         ' Only the user tone has stored pSR values.
         If (m_byINST(iChannel) = 0) Then
-            If ((m_byUsePSE And &H1) And (GetReg(&H0) And &H20)) Then
-                outp(&H6, CLng(InputBox(&H6)) And &HF0 + m_byPSR(0))
+            If ((m_byUsePSE And &H1) AndAlso (GetReg(&H0) And &H20)) Then
+                outp(&H6, (GetReg(&H6) And &HF0) + m_byPSR(0))
             End If
-            If ((m_byUsePSE And &H2) And (GetReg(&H1) And &H20)) Then
-                outp(&H7, CLng(InputBox(&H7)) And &HF0 + m_byPSR(1))
+            If ((m_byUsePSE And &H2) AndAlso (GetReg(&H1) And &H20)) Then
+                outp(&H7, (GetReg(&H7) And &HF0) + m_byPSR(1))
             End If
         End If
 

@@ -187,7 +187,7 @@ Partial Public Class TE
                 gbOP3.Enabled = False
                 gbOP4.Enabled = False
             Case 4
-                SetupSoundChip(New OPL3, True, 14318000)
+                SetupSoundChip(New OPL3, True, 14318000, 1)
             Case 5
                 SetupSoundChip(New OPLL, True, 0)
                 gbOP3.Enabled = False
@@ -209,7 +209,7 @@ Partial Public Class TE
                 gbOP3.Enabled = False
                 gbOP4.Enabled = False
                 ToolTip.SetToolTip(txtOP1DT2, "MAX:3")
-                ToolTip.SetToolTip(txtOP1DT2, "MAX:3")
+                ToolTip.SetToolTip(txtOP2DT2, "MAX:3")
 
         End Select
     End Sub
