@@ -107,8 +107,25 @@ Partial Public Class TE
             If (data.GetDataPresent(DataFormats.Text)) Then
                 Dim text As String = DirectCast(data.GetData(DataFormats.Text),  _
                     String)
+                ' The inverse of コピー: line 1 fills txtCOMs, line 2 txtOP1s, and so on.
+                Dim sLines() As String = text.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                Dim txtArrays()() As TextBox = {txtCOMs, txtOP1s, txtOP2s, txtOP3s, txtOP4s}
+                For i As Integer = 0 To Math.Min(sLines.Length, txtArrays.Length) - 1
+                    BuildCSVToControl(sLines(i), txtArrays(i))
+                Next
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Puts one line's comma-separated values into the array's boxes in order. Boxes past the last
+    ''' value keep their text.
+    ''' </summary>
+    Private Sub BuildCSVToControl(ByVal sLine As String, ByRef txtTemps As TextBox())
+        Dim sValues() As String = sLine.Split(","c)
+        For i As Integer = 0 To Math.Min(sValues.Length, txtTemps.Length) - 1
+            txtTemps(i).Text = sValues(i)
+        Next
     End Sub
 
     Private Sub Button1_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmLoadADPCM.Click
