@@ -49,6 +49,13 @@ Partial Public Class TE
 
             sIFInfo = SoundChip.GetInformation
         End If
+        ' The ADPCM buttons serve only a chip that takes ADPCM in RAM mode 1, the mode their
+        ' handlers use.
+        Dim bADPCM As Boolean = SoundChip IsNot Nothing AndAlso SoundChip.IsSupportADPCM(1)
+        btmLoadADPCM.Visible = bADPCM
+        btmLoadADPCM.Enabled = bADPCM
+        btnADPCMPlay.Visible = bADPCM
+        btnADPCMPlay.Enabled = bADPCM
         'タイトル
         Me.Text = m_sTitle & sIFInfo
         '操作系表示更新

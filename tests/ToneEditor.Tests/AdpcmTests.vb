@@ -1,0 +1,34 @@
+Imports System.IO
+
+''' <summary>ADPCM load and play: an .SPB file goes into the OPNA's ADPCM memory, then plays.</summary>
+Public Class AdpcmTests
+    <Fact>
+    Public Sub OpnaLoadsAnSpbFileAndPlaysIt()
+        Using r As New Running()
+            Assert.True(r.Form.btmLoadADPCM.Visible AndAlso r.Form.btmLoadADPCM.Enabled)
+            Assert.True(r.Form.btnADPCMPlay.Visible AndAlso r.Form.btnADPCMPlay.Enabled)
+            Dim sPath As String = Path.GetTempFileName() & ".SPB"
+            Dim bytes(299) As Byte
+            bytes(0) = &H5A
+            File.WriteAllBytes(sPath, bytes)
+            r.OnModal(Sub(f) Running.Choose(f, sPath))
+            r.Form.btmLoadADPCM.PerformClick()
+            Dim s As String = r.Printed()
+            ' 301 bytes in RAM mode 1: stop address (301 >> 5) - 2 = 7, and 256 bytes are sent.
+            Assert.Contains("out &H101 &H02", s)
+            Assert.Contains("out &H104 &H07", s)
+            Assert.Contains("out &H108 &H5A", s)
+            Assert.Equal(256, s.Split({"out &H108 "}, StringSplitOptions.None).Length - 1)
+            r.Form.btnADPCMPlay.PerformClick()
+            s = r.Printed()
+            Assert.Contains("out &H101 &HC2", s)
+            Assert.Contains("out &H104 &H09", s)
+            Assert.Contains("out &H110 &H8C", s)
+            Assert.Contains("out &H100 &HA0", s)
+        End Using
+        Using r As New Running("OPM(4.00MHz)")
+            Assert.False(r.Form.btmLoadADPCM.Visible OrElse r.Form.btmLoadADPCM.Enabled)
+            Assert.False(r.Form.btnADPCMPlay.Visible OrElse r.Form.btnADPCMPlay.Enabled)
+        End Using
+    End Sub
+End Class
