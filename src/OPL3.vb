@@ -244,7 +244,7 @@ Public Class OPL3
             iChannel = iChannel - 9
         End If
         ' Example: FB 5 and CON 1 give 0x0B, and with the upper bits set this becomes 0xFB.
-        outp(&HC0 + iChannel, ((dt(1) << 1) + dt(0)) Or &HF0)   'FB & CON
+        outp(&HC0 + lOffset + iChannel, ((dt(1) << 1) + dt(0)) Or &HF0)   'FB & CON
         opoutp(co(iChannel) + lOffset + 0, dt, 11)              'OP1
         opoutp(co(iChannel) + lOffset + 3, dt, 22)              'OP2
 
