@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Threading
 
 ''' <summary>Start, About and Exit.</summary>
 Public Class AppTests
@@ -32,13 +31,13 @@ Public Class AppTests
 
     <Fact>
     Public Sub FileExitEndsTheProgram()
+        ' Lets the windows that this test process closed go first, so that only the program's has the title.
+        Application.DoEvents()
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ToneEditor.exe") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using p As Process = Process.Start(psi)
             Try
                 ' The title gains its space once TE_Load has run; then File > Exit from the keyboard.
-                Process.Start("xdotool", "search --sync --name ""Tone Editor""").WaitForExit(20000)
-                Thread.Sleep(1000)
-                Process.Start("xdotool", "key --delay 500 alt+f x").WaitForExit()
+                Process.Start("xdotool", "search --sync --onlyvisible --name ""Tone Editor"" windowfocus --sync sleep 1 key --delay 500 alt+f x").WaitForExit(30000)
                 Assert.True(p.WaitForExit(10000))
                 Assert.Equal(0, p.ExitCode)
             Finally
