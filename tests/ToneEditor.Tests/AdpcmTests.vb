@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>ADPCM load and play: an .SPB file goes into the OPNA's ADPCM memory, then plays.</summary>
 Public Class AdpcmTests
     <Fact>

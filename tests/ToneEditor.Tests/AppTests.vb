@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>Start, About and Exit.</summary>
 Public Class AppTests
     <Fact>

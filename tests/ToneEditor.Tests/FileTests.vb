@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-
 ''' <summary>Saving and opening a tone as a 55-byte .FTN file.</summary>
 Public Class FileTests
     <Fact>

@@ -1,5 +1,3 @@
-Imports System.Windows.Forms
-
 ''' <summary>Playing notes from the on-screen and PC keyboards, on the chosen channel, with each chip's pitch tables.</summary>
 Public Class PlayTests
     Private Shared Sub Click(ByVal key As Button, ByVal sOn As String)
