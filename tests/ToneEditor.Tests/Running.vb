@@ -34,8 +34,9 @@ Friend Class Running
     ''' <summary>Types the comma-separated values into the array's boxes, in order.</summary>
     Public Sub Fill(ByVal sName As String, ByVal sValues As String)
         Dim s() As String = sValues.Split(","c)
+        Dim txt() As TextBox = Boxes(sName)
         For i As Integer = 0 To s.Length - 1
-            Boxes(sName)(i).Text = s(i)
+            txt(i).Text = s(i)
         Next
     End Sub
 
