@@ -470,6 +470,7 @@ Partial Public Class TE
         ' Both groups are re-enabled here so ValidateParams checks OP3 and OP4 again.
         gbOP3.Enabled = True
         gbOP4.Enabled = True
+        txtOP2TL.MaxLength = 3 ' OPLL sets 2 for VOL
 
         SetOPAttribSub(commatt, gbCOMs, txtCOMs)
         SetOPAttribSub(opatt, gbOP1s, txtOP1s)

@@ -18,6 +18,9 @@ Public Class ChipTypeTests
             f.cbChipType.SelectedIndex = 5 ' OPLL: OP2's TL box is the volume
             Assert.Equal("VOL", f.gbOP2TL.Text)
             Assert.Equal("MAX:15", f.ToolTip.GetToolTip(f.txtOP2TL))
+            Assert.Equal(2, f.txtOP2TL.MaxLength)
+            f.cbChipType.SelectedIndex = 0 ' OPNA after OPLL: TL takes three digits again
+            Assert.Equal(3, f.txtOP2TL.MaxLength)
             f.cbChipType.SelectedIndex = 3 ' OPL3(2OP): VOL is TL again
             Assert.EndsWith("(YMF262:14318000)", f.Text)
             Assert.Equal("pSR", f.gbOP1D2R.Text)
