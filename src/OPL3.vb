@@ -109,7 +109,7 @@ Public Class OPL3
                     ' m_iChipType keeps the last chip tried, even when that attempt also fails.
                     m_iChipType = NetGSELF.CHIP_TYPE.OPL2
                     If m_bInitialized Then
-                        outp(&H1&, &H14&)
+                        outp(&H1&, &H20&)   'Wave select enable
                     End If
                 End If
             Case OPL_TYPE.OPL

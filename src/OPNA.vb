@@ -235,21 +235,18 @@ Public Class OPNA
 
         ' Mode 0 counts addresses in 4-byte units and mode 1 in 32-byte units. For 1000 bytes in
         ' mode 0, the stop address is 250 - 2 = 248 and bytes 0 to 995 are sent. In mode 1, the
-        ' stop address is 29 and bytes 0 to 959 are sent.
+        ' stop address is 29 and bytes 0 to 959 are sent. A sample under two units gets stop address
+        ' 0 and is sent up to its last byte.
         If (iRAMMODE = 0) Then
             ram_mode = 0
-            If Not (data_len And 3) = 3 Then
-                data_len = (data_len >> 2) - 2
-                i = CUShort(data_len)
-                data_len = (data_len << 2) + 3
-            End If
+            data_len = Math.Max(data_len >> 2, 2) - 2
+            i = CUShort(data_len)
+            data_len = (data_len << 2) + 3
         ElseIf (iRAMMODE = 1) Then
             ram_mode = 2
-            If Not (data_len And 31) = 31 Then
-                data_len = (data_len >> 5) - 2
-                i = CUShort(data_len)
-                data_len = (data_len << 5) + 31
-            End If
+            data_len = Math.Max(data_len >> 5, 2) - 2
+            i = CUShort(data_len)
+            data_len = (data_len << 5) + 31
         Else
             Return False
         End If
@@ -271,7 +268,7 @@ Public Class OPNA
         outp(&H110, &H1B)
         outp(&H110, &H13)
 
-        For s_wk = 0 To data_len
+        For s_wk = 0 To Math.Min(data_len, d.Length - 1)
             outp(&H108, d(s_wk))
             ' Waits for status bit 7 to clear before the next byte. The loop has no time limit.
             Do
@@ -294,7 +291,7 @@ Public Class OPNA
 
     ''' <summary>
     ''' Only d.Length is used here, so pass the same array that was stored. The stop address is the
-    ''' length in address units without the -2 used by StoreADPCM: 1000 bytes in mode 0 gives 250.
+    ''' one StoreADPCM sets: 1000 bytes in mode 0 gives 248.
     ''' </summary>
     Public Overrides Function KeyOnADPCM(ByRef d() As Byte, ByVal iRAMMODE As Integer) As Boolean
 
@@ -306,10 +303,10 @@ Public Class OPNA
         data_len = d.Length
 
         If (iRAMMODE = 0) Then
-            data_len = data_len >> 2
+            data_len = Math.Max(data_len >> 2, 2) - 2
             ram_mode = 0
         ElseIf (iRAMMODE = 1) Then
-            data_len = data_len >> 5
+            data_len = Math.Max(data_len >> 5, 2) - 2
             ram_mode = 2
         Else
             Return False

@@ -144,7 +144,7 @@ Partial Public Class TE
             ' Only fields whose tooltip starts with "MAX:" step upward, and the count stops at the
             ' maximum parsed after those four characters.
             If InStr(stooltip, "MAX:") = 1 Then
-                Dim iValue As Byte = Val(sText)
+                Dim iValue As Integer = Val(sText)
                 Dim iMax As Byte = Val(Mid(stooltip, 5))
 
                 If iValue < iMax Then iValue = iValue + 1
@@ -160,7 +160,7 @@ Partial Public Class TE
             If Not IsNumeric(sText) Then Exit Sub
 
             ' Down is not limited by the tooltip and stops at zero.
-            Dim iValue As Byte = Val(sText)
+            Dim iValue As Integer = Val(sText)
 
             If iValue > 0 Then iValue = iValue - 1
 
@@ -306,12 +306,11 @@ Partial Public Class TE
         ArrayToControlOP(txtOP3s, 33)
         ArrayToControlOP(txtOP4s, 44)
 
-        ' Flags are read back from bits 0 to 3 of byte 4. A clear bit leaves the box as it was
-        ' rather than unchecking it.
-        If chkOP1pSR.Enabled AndAlso (byTone(4) And &H1) Then chkOP1pSR.Checked = True
-        If chkOP2pSR.Enabled AndAlso (byTone(4) And &H2) Then chkOP2pSR.Checked = True
-        If chkOP3pSR.Enabled AndAlso (byTone(4) And &H4) Then chkOP3pSR.Checked = True
-        If chkOP4pSR.Enabled AndAlso (byTone(4) And &H8) Then chkOP4pSR.Checked = True
+        ' Flags are read back from bits 0 to 3 of byte 4. A clear bit unchecks the box.
+        If chkOP1pSR.Enabled Then chkOP1pSR.Checked = (byTone(4) And &H1) <> 0
+        If chkOP2pSR.Enabled Then chkOP2pSR.Checked = (byTone(4) And &H2) <> 0
+        If chkOP3pSR.Enabled Then chkOP3pSR.Checked = (byTone(4) And &H4) <> 0
+        If chkOP4pSR.Enabled Then chkOP4pSR.Checked = (byTone(4) And &H8) <> 0
     End Sub
 
     Private Function ValidateText(ByRef btn As TextBox) As Boolean
@@ -499,8 +498,14 @@ Partial Public Class TE
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveAs.Click
-        ' Unlike the Set button, saving copies the fields without running ValidateParams.
-        ControlToArray()
+        ' Unlike the Set button, saving copies the fields without running ValidateParams. A field
+        ' that holds no byte value is reported, and nothing is saved.
+        Try
+            ControlToArray()
+        Catch ex As Exception
+            MessageBox.Show("保存に失敗しました" + ex.Message)
+            Exit Sub
+        End Try
 
         SaveFileDialog.Filter = "Fm ToNe files(*.FTN)|*.FTN|All files(*.*)|*.*"
         SaveFileDialog.DefaultExt = "FTN"
@@ -578,7 +583,12 @@ Partial Public Class TE
     End Sub
 
     Private Sub 名前を付けて保存AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 名前を付けて保存AToolStripMenuItem.Click
-        ControlToArray()
+        Try
+            ControlToArray()
+        Catch ex As Exception
+            MessageBox.Show("保存に失敗しました" + ex.Message)
+            Exit Sub
+        End Try
 
         SaveFileDialog.Filter = "Fm ToNe files(*.FTN)|*.FTN|All files(*.*)|*.*"
         SaveFileDialog.DefaultExt = "FTN"

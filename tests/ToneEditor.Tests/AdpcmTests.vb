@@ -20,9 +20,21 @@ Public Class AdpcmTests
             r.Form.btnADPCMPlay.PerformClick()
             s = r.Printed()
             Assert.Contains("out &H101 &HC2", s)
-            Assert.Contains("out &H104 &H09", s)
+            Assert.Contains("out &H104 &H07", s) ' the stop address the store set
             Assert.Contains("out &H110 &H8C", s)
             Assert.Contains("out &H100 &HA0", s)
+            ' 319 bytes are 31 past a multiple of 32: stop address (319 >> 5) - 2 = 7 as well.
+            Dim sMessage As String = Nothing
+            File.WriteAllBytes(sPath, New Byte(317) {})
+            r.OnModal(Sub(f)
+                          r.OnModal(Sub(m) sMessage = Running.Answer(m))
+                          Running.Choose(f, sPath)
+                      End Sub)
+            r.Form.btmLoadADPCM.PerformClick()
+            s = r.Printed()
+            Assert.Null(sMessage)
+            Assert.Contains("out &H104 &H07", s)
+            Assert.Equal(256, s.Split({"out &H108 "}, StringSplitOptions.None).Length - 1)
         End Using
         Using r As New Running("OPM(4.00MHz)")
             Assert.False(r.Form.btmLoadADPCM.Visible OrElse r.Form.btmLoadADPCM.Enabled)

@@ -12,6 +12,15 @@ Public Class FieldTests
             Running.Press(f.txtOP1AR, Keys.Down)
             Running.Press(f.txtOP1AR, Keys.Down)
             Assert.Equal("0", f.txtOP1AR.Text)
+            ' A value past a byte steps too, without overflowing.
+            f.txtOP1TL.Text = "300"
+            Running.Press(f.txtOP1TL, Keys.Up)
+            Assert.Equal("300", f.txtOP1TL.Text)
+            Running.Press(f.txtOP1TL, Keys.Down)
+            Assert.Equal("299", f.txtOP1TL.Text)
+            f.txtOP1TL.Text = "-1"
+            Running.Press(f.txtOP1TL, Keys.Up)
+            Assert.Equal("0", f.txtOP1TL.Text)
             ' A field the chip lacks has no MAX and does not step up; text that is no number stays.
             f.txtOM.Text = "3"
             Running.Press(f.txtOM, Keys.Up)

@@ -20,12 +20,25 @@ Public Class FileTests
             f.txtCON.Text = "0"
             f.txtOP4AME.Text = "0"
             f.chkOP2pSR.Checked = False
+            f.chkOP1pSR.Checked = True ' its bit is clear in the file
             r.OnModal(Sub(d) Running.Choose(d, sPath))
             f.FToolStripMenuItem.PerformClick()
             Assert.Equal("3", f.txtCON.Text)
             Assert.Equal("1", f.txtOP4AME.Text)
             Assert.True(f.chkOP2pSR.Checked)
+            Assert.False(f.chkOP1pSR.Checked)
             Assert.Equal("2", f.txtSYC.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AToneWithAnEmptyFieldIsNotSavedAndTheFailureIsShown()
+        Using r As New Running()
+            Dim sMessage As String = Nothing
+            r.Form.txtOP1TL.Text = ""
+            r.OnModal(Sub(m) sMessage = Running.Answer(m))
+            r.Form.名前を付けて保存AToolStripMenuItem.PerformClick()
+            Assert.StartsWith("保存に失敗しました", sMessage)
         End Using
     End Sub
 
@@ -36,10 +49,7 @@ Public Class FileTests
             Dim sMessage As String = Nothing
             Using locked As New FileStream(sPath, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
                 r.OnModal(Sub(d)
-                              r.OnModal(Sub(m)
-                                            sMessage = m.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(m)
-                                            m.Close()
-                                        End Sub)
+                              r.OnModal(Sub(m) sMessage = Running.Answer(m))
                               Running.Choose(d, sPath)
                           End Sub)
                 r.Form.FToolStripMenuItem.PerformClick()

@@ -72,6 +72,13 @@ Friend Class Running
         CType(dialog.AcceptButton, Button).PerformClick()
     End Sub
 
+    ''' <summary>Reads a message box's text and closes it, as a user reads and presses OK.</summary>
+    Public Shared Function Answer(ByVal m As Form) As String
+        Dim s As String = m.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(m)
+        m.Close()
+        Return s
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         m_timers.ForEach(Sub(t) t.Dispose())
         Form.Dispose()
