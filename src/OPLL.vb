@@ -15,7 +15,7 @@ Public Class OPLL
     ''' <summary>
     ''' Stored once, not per channel, because only the one user tone carries pSR.
     ''' </summary>
-    Private m_byUsePSE As Byte
+    Private m_byUsePSR As Byte
     Private m_byPSR(2) As Byte
 
     Private OPLL_common_attrib As OP_Attrib() = New OP_Attrib() _
@@ -108,7 +108,7 @@ Public Class OPLL
         ' Operator data is written only for the user tone. Writing it changes every channel
         ' currently set to instrument 0.
         If dt(0) = 0 Then
-            m_byUsePSE = dt(4)
+            m_byUsePSR = dt(4)
             m_byPSR(0) = dt(13)
             m_byPSR(1) = dt(24)
             ' Offset 0 is the modulator and offset 1 the carrier. They take dt blocks 11 and 22.
@@ -141,10 +141,10 @@ Public Class OPLL
 
         ' Only the user tone has stored pSR values.
         If (m_byINST(iChannel) = 0) Then
-            If ((m_byUsePSE And &H1) AndAlso (GetReg(&H0) And &H20)) Then
+            If ((m_byUsePSR And &H1) AndAlso (GetReg(&H0) And &H20)) Then
                 outp(&H6, (GetReg(&H6) And &HF0) + m_byPSR(0))
             End If
-            If ((m_byUsePSE And &H2) AndAlso (GetReg(&H1) And &H20)) Then
+            If ((m_byUsePSR And &H2) AndAlso (GetReg(&H1) And &H20)) Then
                 outp(&H7, (GetReg(&H7) And &HF0) + m_byPSR(1))
             End If
         End If

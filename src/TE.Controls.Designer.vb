@@ -94,7 +94,7 @@ Partial Class TE
     Friend WithEvents txtOP4D1R As System.Windows.Forms.TextBox
     Friend WithEvents gbOP4AR As System.Windows.Forms.GroupBox
     Friend WithEvents txtOP4AR As System.Windows.Forms.TextBox
-    Friend WithEvents GroupBox54 As System.Windows.Forms.GroupBox
+    Friend WithEvents gbFile As System.Windows.Forms.GroupBox
     Friend WithEvents btnSaveAs As System.Windows.Forms.Button
     Friend WithEvents SaveFileDialog As System.Windows.Forms.SaveFileDialog
     Friend WithEvents btnSetToneFMChip As System.Windows.Forms.Button
@@ -163,7 +163,7 @@ Partial Class TE
     Friend WithEvents btnKey1 As System.Windows.Forms.Button
     Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
     Friend WithEvents ファイルToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 開くOToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents 名前を付けて保存AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents 終了XToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -189,7 +189,7 @@ Partial Class TE
     Friend WithEvents pctOPL3_2 As System.Windows.Forms.PictureBox
     Friend WithEvents pctOPL3_3 As System.Windows.Forms.PictureBox
     Friend WithEvents 貼り付けPToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents btmLoadADPCM As System.Windows.Forms.Button
+    Friend WithEvents btnLoadADPCM As System.Windows.Forms.Button
     Friend WithEvents gbChannel As System.Windows.Forms.GroupBox
     Friend WithEvents txtChannel As System.Windows.Forms.TextBox
     Friend WithEvents btnADPCMPlay As System.Windows.Forms.Button

@@ -106,7 +106,7 @@ Partial Class TE
         Me.txtOP4D1R = New System.Windows.Forms.TextBox()
         Me.gbOP4AR = New System.Windows.Forms.GroupBox()
         Me.txtOP4AR = New System.Windows.Forms.TextBox()
-        Me.GroupBox54 = New System.Windows.Forms.GroupBox()
+        Me.gbFile = New System.Windows.Forms.GroupBox()
         Me.btnLoad = New System.Windows.Forms.Button()
         Me.btnSaveAs = New System.Windows.Forms.Button()
         Me.SaveFileDialog = New System.Windows.Forms.SaveFileDialog()
@@ -191,7 +191,7 @@ Partial Class TE
         Me.btnKey1 = New System.Windows.Forms.Button()
         Me.MenuStrip = New System.Windows.Forms.MenuStrip()
         Me.ファイルToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.FToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.開くOToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.名前を付けて保存AToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
         Me.終了XToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -200,7 +200,7 @@ Partial Class TE
         Me.貼り付けPToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ヘルプHToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToneEditor仮についてToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.btmLoadADPCM = New System.Windows.Forms.Button()
+        Me.btnLoadADPCM = New System.Windows.Forms.Button()
         Me.gbChannel = New System.Windows.Forms.GroupBox()
         Me.txtChannel = New System.Windows.Forms.TextBox()
         Me.btnADPCMPlay = New System.Windows.Forms.Button()
@@ -253,7 +253,7 @@ Partial Class TE
         Me.gbOP4D2R.SuspendLayout()
         Me.gbOP4D1R.SuspendLayout()
         Me.gbOP4AR.SuspendLayout()
-        Me.GroupBox54.SuspendLayout()
+        Me.gbFile.SuspendLayout()
         Me.gbCommon.SuspendLayout()
         Me.gbAlgorithm.SuspendLayout()
         Me.pnlConIcon.SuspendLayout()
@@ -1199,16 +1199,16 @@ Partial Class TE
         Me.txtOP4AR.TabIndex = 0
         Me.txtOP4AR.Text = "31"
         Me.ToolTip.SetToolTip(Me.txtOP4AR, "MAX:31")
-        'GroupBox54
-        Me.GroupBox54.Controls.Add(Me.btnLoad)
-        Me.GroupBox54.Controls.Add(Me.btnSaveAs)
-        Me.GroupBox54.Location = New System.Drawing.Point(700, 236)
-        Me.GroupBox54.Name = "GroupBox54"
-        Me.GroupBox54.Size = New System.Drawing.Size(94, 100)
-        Me.GroupBox54.TabIndex = 6
-        Me.GroupBox54.TabStop = False
-        Me.GroupBox54.Text = "ファイル操作"
-        Me.GroupBox54.Visible = False
+        'gbFile
+        Me.gbFile.Controls.Add(Me.btnLoad)
+        Me.gbFile.Controls.Add(Me.btnSaveAs)
+        Me.gbFile.Location = New System.Drawing.Point(700, 236)
+        Me.gbFile.Name = "gbFile"
+        Me.gbFile.Size = New System.Drawing.Size(94, 100)
+        Me.gbFile.TabIndex = 6
+        Me.gbFile.TabStop = False
+        Me.gbFile.Text = "ファイル操作"
+        Me.gbFile.Visible = False
         'btnLoad
         Me.btnLoad.Location = New System.Drawing.Point(8, 18)
         Me.btnLoad.Name = "btnLoad"
@@ -1902,14 +1902,14 @@ Partial Class TE
         Me.MenuStrip.TabIndex = 16
         Me.MenuStrip.Text = "MenuStrip1"
         'ファイルToolStripMenuItem
-        Me.ファイルToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FToolStripMenuItem, Me.名前を付けて保存AToolStripMenuItem, Me.ToolStripMenuItem1, Me.終了XToolStripMenuItem})
+        Me.ファイルToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.開くOToolStripMenuItem, Me.名前を付けて保存AToolStripMenuItem, Me.ToolStripMenuItem1, Me.終了XToolStripMenuItem})
         Me.ファイルToolStripMenuItem.Name = "ファイルToolStripMenuItem"
         Me.ファイルToolStripMenuItem.Size = New System.Drawing.Size(70, 20)
         Me.ファイルToolStripMenuItem.Text = "ファイル(&F)"
-        'FToolStripMenuItem
-        Me.FToolStripMenuItem.Name = "FToolStripMenuItem"
-        Me.FToolStripMenuItem.Size = New System.Drawing.Size(192, 22)
-        Me.FToolStripMenuItem.Text = "開く(&O)..."
+        '開くOToolStripMenuItem
+        Me.開くOToolStripMenuItem.Name = "開くOToolStripMenuItem"
+        Me.開くOToolStripMenuItem.Size = New System.Drawing.Size(192, 22)
+        Me.開くOToolStripMenuItem.Text = "開く(&O)..."
         '名前を付けて保存AToolStripMenuItem
         Me.名前を付けて保存AToolStripMenuItem.Name = "名前を付けて保存AToolStripMenuItem"
         Me.名前を付けて保存AToolStripMenuItem.Size = New System.Drawing.Size(192, 22)
@@ -1943,15 +1943,15 @@ Partial Class TE
         Me.ToneEditor仮についてToolStripMenuItem.Name = "ToneEditor仮についてToolStripMenuItem"
         Me.ToneEditor仮についてToolStripMenuItem.Size = New System.Drawing.Size(255, 22)
         Me.ToneEditor仮についてToolStripMenuItem.Text = "ToneEditor(仮)のバージョン情報(&A)"
-        'btmLoadADPCM
-        Me.btmLoadADPCM.Enabled = False
-        Me.btmLoadADPCM.Location = New System.Drawing.Point(704, 184)
-        Me.btmLoadADPCM.Name = "btmLoadADPCM"
-        Me.btmLoadADPCM.Size = New System.Drawing.Size(96, 24)
-        Me.btmLoadADPCM.TabIndex = 19
-        Me.btmLoadADPCM.Text = "ADPCMロード(&L)"
-        Me.btmLoadADPCM.UseVisualStyleBackColor = True
-        Me.btmLoadADPCM.Visible = False
+        'btnLoadADPCM
+        Me.btnLoadADPCM.Enabled = False
+        Me.btnLoadADPCM.Location = New System.Drawing.Point(704, 184)
+        Me.btnLoadADPCM.Name = "btnLoadADPCM"
+        Me.btnLoadADPCM.Size = New System.Drawing.Size(96, 24)
+        Me.btnLoadADPCM.TabIndex = 19
+        Me.btnLoadADPCM.Text = "ADPCMロード(&L)"
+        Me.btnLoadADPCM.UseVisualStyleBackColor = True
+        Me.btnLoadADPCM.Visible = False
         'gbChannel
         Me.gbChannel.Controls.Add(Me.txtChannel)
         Me.gbChannel.Location = New System.Drawing.Point(118, 29)
@@ -1983,11 +1983,11 @@ Partial Class TE
         Me.Controls.Add(Me.gbType)
         Me.Controls.Add(Me.btnADPCMPlay)
         Me.Controls.Add(Me.gbChannel)
-        Me.Controls.Add(Me.btmLoadADPCM)
+        Me.Controls.Add(Me.btnLoadADPCM)
         Me.Controls.Add(Me.gbKeyboard)
         Me.Controls.Add(Me.gbCommon)
         Me.Controls.Add(Me.btnSetToneFMChip)
-        Me.Controls.Add(Me.GroupBox54)
+        Me.Controls.Add(Me.gbFile)
         Me.Controls.Add(Me.gbOP4)
         Me.Controls.Add(Me.gbOP3)
         Me.Controls.Add(Me.gbOP2)
@@ -2094,7 +2094,7 @@ Partial Class TE
         Me.gbOP4D1R.PerformLayout()
         Me.gbOP4AR.ResumeLayout(False)
         Me.gbOP4AR.PerformLayout()
-        Me.GroupBox54.ResumeLayout(False)
+        Me.gbFile.ResumeLayout(False)
         Me.gbCommon.ResumeLayout(False)
         Me.gbAlgorithm.ResumeLayout(False)
         Me.pnlConIcon.ResumeLayout(False)

@@ -52,8 +52,8 @@ Partial Public Class TE
         ' The ADPCM buttons serve only a chip that takes ADPCM in RAM mode 1, the mode their
         ' handlers use.
         Dim bADPCM As Boolean = SoundChip IsNot Nothing AndAlso SoundChip.IsSupportADPCM(1)
-        btmLoadADPCM.Visible = bADPCM
-        btmLoadADPCM.Enabled = bADPCM
+        btnLoadADPCM.Visible = bADPCM
+        btnLoadADPCM.Enabled = bADPCM
         btnADPCMPlay.Visible = bADPCM
         btnADPCMPlay.Enabled = bADPCM
         'タイトル
@@ -135,7 +135,7 @@ Partial Public Class TE
         Next
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btmLoadADPCM.Click
+    Private Sub btnLoadADPCM_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnLoadADPCM.Click
         OpenFileDialog.Filter = "SPB OPNA-ADPCM files(*.SPB)|*.SPB|All files(*.*)|*.*"
         OpenFileDialog.DefaultExt = "SPB"
         OpenFileDialog.FilterIndex = 1

@@ -124,7 +124,7 @@ Partial Public Class TE
 
     Private Sub txtCOMs_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
-        Dim btn As TextBox = sender
+        Dim txt As TextBox = sender
 
         ' Enter applies the tone only when the Set button is enabled. The key press is suppressed
         ' so it does not also reach the text box.
@@ -136,10 +136,10 @@ Partial Public Class TE
             End If
 
         ElseIf e.KeyValue = Keys.Up Then
-            Dim sText = btn.Text
+            Dim sText = txt.Text
             If Not IsNumeric(sText) Then Exit Sub
 
-            Dim stooltip As String = ToolTip.GetToolTip(btn)
+            Dim stooltip As String = ToolTip.GetToolTip(txt)
 
             ' Only fields whose tooltip starts with "MAX:" step upward, and the count stops at the
             ' maximum parsed after those four characters.
@@ -149,14 +149,14 @@ Partial Public Class TE
 
                 If iValue < iMax Then iValue = iValue + 1
 
-                btn.Text = iValue.ToString()
+                txt.Text = iValue.ToString()
 
                 e.Handled = True
                 e.SuppressKeyPress = True
             End If
 
         ElseIf e.KeyValue = Keys.Down Then
-            Dim sText = btn.Text
+            Dim sText = txt.Text
             If Not IsNumeric(sText) Then Exit Sub
 
             ' Down is not limited by the tooltip and stops at zero.
@@ -164,26 +164,26 @@ Partial Public Class TE
 
             If iValue > 0 Then iValue = iValue - 1
 
-            btn.Text = iValue.ToString()
+            txt.Text = iValue.ToString()
 
             e.Handled = True
             e.SuppressKeyPress = True
         Else
 
-            Dim iChannels As Integer = IsKeyboardKey(e.KeyValue)
+            Dim iKey As Integer = IsKeyboardKey(e.KeyValue)
             ' Note keys are swallowed so letters are not typed into the field while notes are
             ' played from it.
-            If iChannels <> -1 Then
+            If iKey <> -1 Then
                 e.Handled = True
                 e.SuppressKeyPress = True
-                If SoundChip IsNot Nothing Then SoundChip.KeyOn(m_iChannel, iChannels + m_iOffset)
+                If SoundChip IsNot Nothing Then SoundChip.KeyOn(m_iChannel, iKey + m_iOffset)
             End If
         End If
     End Sub
 
     Private Sub txtCOMs_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
-        Dim iChannels As Integer = IsKeyboardKey(e.KeyValue)
-        If iChannels <> -1 Then
+        Dim iKey As Integer = IsKeyboardKey(e.KeyValue)
+        If iKey <> -1 Then
             e.Handled = True
             e.SuppressKeyPress = True
             ' KeyOff takes only the channel, so releasing any note key stops whatever note is
@@ -313,7 +313,7 @@ Partial Public Class TE
         If chkOP4pSR.Enabled Then chkOP4pSR.Checked = (byTone(4) And &H8) <> 0
     End Sub
 
-    Private Function ValidateText(ByRef btn As TextBox) As Boolean
+    Private Function ValidateText(ByRef txt As TextBox) As Boolean
         Dim ret As Boolean = False
 
         'チャンネルを確認
@@ -335,30 +335,30 @@ Partial Public Class TE
                 End If
         End Select
 
-        Dim stooltip As String = ToolTip.GetToolTip(btn)
+        Dim stooltip As String = ToolTip.GetToolTip(txt)
 
         ' Fields without a "MAX:" tooltip, such as unused ones, pass without a range check.
         If InStr(stooltip, "MAX:") <> 1 Then Return True
 
 
-        Select Case btn.Text
+        Select Case txt.Text
             Case ""
-                btn.SelectAll()
-                btn.Focus()
+                txt.SelectAll()
+                txt.Focus()
                 System.Media.SystemSounds.Beep.Play()
                 Exit Function
             Case Else
-                If Not IsNumeric(btn.Text) Then
-                    btn.SelectAll()
-                    btn.Focus()
+                If Not IsNumeric(txt.Text) Then
+                    txt.SelectAll()
+                    txt.Focus()
                     System.Media.SystemSounds.Beep.Play()
                     Exit Function
                 Else
                     Dim iMax As Integer = Val(Mid(stooltip, 5))
 
-                    If Val(btn.Text) > iMax Then
-                        btn.SelectAll()
-                        btn.Focus()
+                    If Val(txt.Text) > iMax Then
+                        txt.SelectAll()
+                        txt.Focus()
                         System.Media.SystemSounds.Beep.Play()
                         Exit Function
                     End If
@@ -373,18 +373,18 @@ Partial Public Class TE
     Private Function ValidateParams() As Boolean
         Dim ret As Boolean = False
 
-        For Each btn In txtCOMs
-            If Not ValidateText(btn) Then
+        For Each txt In txtCOMs
+            If Not ValidateText(txt) Then
                 Exit Function
             End If
         Next
-        For Each btn In txtOP1s
-            If Not ValidateText(btn) Then
+        For Each txt In txtOP1s
+            If Not ValidateText(txt) Then
                 Exit Function
             End If
         Next
-        For Each btn In txtOP2s
-            If Not ValidateText(btn) Then
+        For Each txt In txtOP2s
+            If Not ValidateText(txt) Then
                 Exit Function
             End If
         Next
@@ -392,16 +392,16 @@ Partial Public Class TE
         ' OP3 and OP4 are checked only while their groups are enabled. Checking stops at the first
         ' bad field, which is left focused.
         If gbOP3.Enabled Then
-            For Each btn In txtOP3s
-                If Not ValidateText(btn) Then
+            For Each txt In txtOP3s
+                If Not ValidateText(txt) Then
                     Exit Function
                 End If
             Next
         End If
 
         If gbOP4.Enabled Then
-            For Each btn In txtOP4s
-                If Not ValidateText(btn) Then
+            For Each txt In txtOP4s
+                If Not ValidateText(txt) Then
                     Exit Function
                 End If
             Next
@@ -415,23 +415,23 @@ Partial Public Class TE
 
         ' opatt is indexed by position, so it needs at least one entry per group box and per text
         ' box.
-        For Each btn As GroupBox In gbOPxS
-            btn.Text = opatt(i).sShort
+        For Each gb As GroupBox In gbOPxS
+            gb.Text = opatt(i).sShort
 
-            ToolTip.SetToolTip(btn, opatt(i).sLong)
+            ToolTip.SetToolTip(gb, opatt(i).sLong)
 
             ' An iBitSize of -1 marks a field the chip does not have, and its group is disabled.
             If opatt(i).iBitSize = -1 Then
-                btn.Enabled = False
+                gb.Enabled = False
             Else
-                btn.Enabled = True
+                gb.Enabled = True
             End If
             i = i + 1
         Next
 
         i = 0
 
-        For Each btn As TextBox In txtOPxS
+        For Each txt As TextBox In txtOPxS
             Dim stooltip As String
 
             If opatt(i).iBitSize = -1 Then
@@ -445,7 +445,7 @@ Partial Public Class TE
                 stooltip = "MAX:" + ((1 << opatt(i).iBitSize) - 1).ToString
             End If
 
-            ToolTip.SetToolTip(btn, stooltip)
+            ToolTip.SetToolTip(txt, stooltip)
 
             i = i + 1
         Next
@@ -497,7 +497,7 @@ Partial Public Class TE
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveAs.Click
+    Private Sub btnSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveAs.Click
         ' Unlike the Set button, saving copies the fields without running ValidateParams. A field
         ' that holds no byte value is reported, and nothing is saved.
         Try
@@ -554,7 +554,7 @@ Partial Public Class TE
 
     End Sub
 
-    Private Sub FToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FToolStripMenuItem.Click
+    Private Sub 開くOToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 開くOToolStripMenuItem.Click
         OpenFileDialog.Filter = "Fm ToNe files(*.FTN)|*.FTN|All files(*.*)|*.*"
         OpenFileDialog.DefaultExt = "FTN"
         OpenFileDialog.FilterIndex = 1

@@ -18,7 +18,7 @@ Public Class dlgHelpAbout
         Me.Close()
     End Sub
 
-    Private Sub Dialog1_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub dlgHelpAbout_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' Replaces the designer's "Version 0.0" placeholder on every load, so version and credit
         ' edits belong here.
         txtVersion.Text = "Version 0.0b 2015/6/28." & vbCrLf & vbCrLf & _

@@ -22,7 +22,7 @@ Public Class FileTests
             f.chkOP2pSR.Checked = False
             f.chkOP1pSR.Checked = True ' its bit is clear in the file
             r.OnModal(Sub(d) Running.Choose(d, sPath))
-            f.FToolStripMenuItem.PerformClick()
+            f.開くOToolStripMenuItem.PerformClick()
             Assert.Equal("3", f.txtCON.Text)
             Assert.Equal("1", f.txtOP4AME.Text)
             Assert.True(f.chkOP2pSR.Checked)
@@ -52,7 +52,7 @@ Public Class FileTests
                               r.OnModal(Sub(m) sMessage = Running.Answer(m))
                               Running.Choose(d, sPath)
                           End Sub)
-                r.Form.FToolStripMenuItem.PerformClick()
+                r.Form.開くOToolStripMenuItem.PerformClick()
             End Using
             Assert.StartsWith("読み込みに失敗しました", sMessage)
             Assert.Equal("1", r.Form.txtCON.Text)
