@@ -198,21 +198,21 @@ Partial Public Class TE
 
         ' The index follows the TE_CHIP_TYPE order, from 0 = OPNA to 7 = OPL2.
         Select Case cb.SelectedIndex
-            Case 0
+            Case TE_CHIP_TYPE.TECT_OPNA
                 SetupSoundChip(New OPNA(0), False, 0)
-            Case 1
+            Case TE_CHIP_TYPE.TECT_OPM400
                 ' 4 MHz and 3.579545 MHz clocks match the OPM400 and OPM358 entries.
                 SetupSoundChip(New OPM, False, 4000000)
-            Case 2
+            Case TE_CHIP_TYPE.TECT_OPM358
                 SetupSoundChip(New OPM, False, 3579545)
-            Case 3
+            Case TE_CHIP_TYPE.TECT_OPL2OP
                 ' 2-operator mode uses only OP1 and OP2.
                 SetupSoundChip(New OPL3, True, 14318000)
                 gbOP3.Enabled = False
                 gbOP4.Enabled = False
-            Case 4
-                SetupSoundChip(New OPL3, True, 14318000, 1)
-            Case 5
+            Case TE_CHIP_TYPE.TECT_OPL4OP
+                SetupSoundChip(New OPL3, True, 14318000, OPL3.OPL_TYPE.OPL3_4OP)
+            Case TE_CHIP_TYPE.TECT_OPLL
                 SetupSoundChip(New OPLL, True, 0)
                 gbOP3.Enabled = False
                 gbOP4.Enabled = False
@@ -222,14 +222,14 @@ Partial Public Class TE
                 'VOLの場合、15がMAXなので入力可能な桁数を2にする
                 txtOP2TL.MaxLength = 2
                 ToolTip.SetToolTip(txtOP2TL, "MAX:15")
-            Case 6
-                SetupSoundChip(New OPL3, True, 0, 3)
+            Case TE_CHIP_TYPE.TECT_OPL
+                SetupSoundChip(New OPL3, True, 0, OPL3.OPL_TYPE.OPL)
                 gbOP3.Enabled = False
                 gbOP4.Enabled = False
                 gbOP1DT2.Enabled = False
                 gbOP2DT2.Enabled = False
-            Case 7
-                SetupSoundChip(New OPL3, True, 0, 2)
+            Case TE_CHIP_TYPE.TECT_OPL2
+                SetupSoundChip(New OPL3, True, 0, OPL3.OPL_TYPE.OPL2)
                 gbOP3.Enabled = False
                 gbOP4.Enabled = False
                 ToolTip.SetToolTip(txtOP1DT2, "MAX:3")

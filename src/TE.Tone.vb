@@ -119,7 +119,7 @@ Partial Public Class TE
         pctOPL3_2.Location = New Point(0, 0)
         pctOPL3_3.Location = New Point(0, 0)
 
-        Me.cbChipType.SelectedIndex = 0
+        Me.cbChipType.SelectedIndex = TE_CHIP_TYPE.TECT_OPNA
     End Sub
 
     Private Sub txtCOMs_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
@@ -633,10 +633,11 @@ Partial Public Class TE
         pctOPL3_2.Visible = False
         pctOPL3_3.Visible = False
 
-        ' Chip types 0 to 2 have eight algorithm diagrams, 3, 6 and 7 have two, and 4 has four.
-        ' Type 5 always shows pctOPL3_0, and a value outside a type's cases leaves none visible.
+        ' OPNA and OPM have eight algorithm diagrams, OPL3(2OP), OPL and OPL2 have two, and
+        ' OPL3(4OP) has four. OPLL always shows pctOPL3_0, and a value outside a type's cases
+        ' leaves none visible.
         Select Case cbChipType.SelectedIndex
-            Case 0, 1, 2
+            Case TE_CHIP_TYPE.TECT_OPNA, TE_CHIP_TYPE.TECT_OPM400, TE_CHIP_TYPE.TECT_OPM358
                 Select Case i
                     Case 0 : pctOPM0.Visible = True
                     Case 1 : pctOPM1.Visible = True
@@ -647,19 +648,19 @@ Partial Public Class TE
                     Case 6 : pctOPM6.Visible = True
                     Case 7 : pctOPM7.Visible = True
                 End Select
-            Case 3, 6, 7
+            Case TE_CHIP_TYPE.TECT_OPL2OP, TE_CHIP_TYPE.TECT_OPL, TE_CHIP_TYPE.TECT_OPL2
                 Select Case i
                     Case 0 : pctOPL0.Visible = True
                     Case 1 : pctOPL1.Visible = True
                 End Select
-            Case 4
+            Case TE_CHIP_TYPE.TECT_OPL4OP
                 Select Case i
                     Case 0 : pctOPL3_0.Visible = True
                     Case 1 : pctOPL3_1.Visible = True
                     Case 2 : pctOPL3_2.Visible = True
                     Case 3 : pctOPL3_3.Visible = True
                 End Select
-            Case 5
+            Case TE_CHIP_TYPE.TECT_OPLL
                 pctOPL3_0.Visible = True
         End Select
 
