@@ -8,8 +8,8 @@ Public Class OPM
     Inherits VBSoundChip
 
     Private m_iClock As Integer
-    Private OPM_KC_3_58
-    Private OPM_KC_4_00
+    Private OPM_KC_3_58 As Integer()
+    Private OPM_KC_4_00 As Integer()
     Private OPM_common_attrib() As OP_Attrib
     Private OPM_op_attrib() As OP_Attrib
 

@@ -18,7 +18,7 @@ Partial Public Class TE
     Private Function SetupSoundChip(ByRef sc As VBSoundChip, _
                                     ByVal bUsePSR As Boolean, _
                                     ByVal iClock As Integer, _
-                                    Optional ByVal iOption As Integer = 0) As Object
+                                    Optional ByVal iOption As Integer = 0) As Boolean
         ' The old chip is released first, and SoundChip stays Nothing unless the new Initialize
         ' succeeds.
         If SoundChip IsNot Nothing Then
@@ -30,7 +30,7 @@ Partial Public Class TE
         SetOPAttrib(sc.GetCommonAttrib(), sc.GetOperatorAttrib(), bUsePSR) '属性セット
 
         SoundChip = Nothing
-        Dim bInit As Object
+        Dim bInit As Boolean
         If m_pGSELF IsNot Nothing Then
             bInit = sc.Initialize(m_pGSELF, iClock, iOption) 'サウンドチップの初期化
         Else
@@ -38,7 +38,6 @@ Partial Public Class TE
         End If
 
         Dim sIFInfo As String
-        ' bInit is an Object, so this comparison is late-bound.
         If bInit = False Then
             btnSetToneFMChip.Enabled = False  'サウンドチップの初期化に失敗したらトランスミットボタン死亡
 

@@ -314,7 +314,6 @@ Partial Public Class TE
     End Sub
 
     Private Function ValidateText(ByRef txt As TextBox) As Boolean
-        Dim ret As Boolean = False
 
         'チャンネルを確認
         Select Case txtChannel.Text
@@ -371,7 +370,6 @@ Partial Public Class TE
     End Function
 
     Private Function ValidateParams() As Boolean
-        Dim ret As Boolean = False
 
         For Each txt In txtCOMs
             If Not ValidateText(txt) Then
